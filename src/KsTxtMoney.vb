@@ -1,0 +1,28 @@
+Public Class KsTxtMoney
+
+    Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        MyBase.OnKeyPress(e)
+        Dim eh As Integer = AscW(e.KeyChar)
+        If eh = 13 Then
+            ConvertToMoney()
+        End If
+    End Sub
+    Private Sub KsTxtMoney_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LostFocus
+        ConvertToMoney()
+    End Sub
+    Private Sub ConvertToMoney()
+        Try
+            If MyBase.Text = "" Then
+                Exit Sub
+            End If
+            MyBase.Text = Format(Convert.ToDouble(MyBase.Text.Replace(".", ",")), "N")
+        Catch ex As Exception
+            MyBase.Text = ""
+        End Try
+    End Sub
+
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+
+    End Sub
+End Class

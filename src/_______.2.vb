@@ -1,0 +1,16 @@
+Partial Public Class Процесс
+
+    ''' <summary>
+    ''' Controls such as Событие exist only after InitializeComponent runs.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class ОсновнаяФорма
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents дтпПокПасВыдан As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents тхтПокАдресРегистр As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents дгПлатежи As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents дтпДатаОпись As System.Windows.Forms.DateTimePicker
+    Friend WithEvents дтпДатаПолис As System.Windows.Forms.DateTimePicker
+    Friend WithEvents дтпДатаЗалог As System.Windows.Forms.DateTimePicker
+    Friend WithEvents дтпДатаДогКупли As System.Windows.Forms.DateTimePicker
+    Friend WithEvents дтпДатаЗаявления As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents чкЗаявление As System.Windows.Forms.CheckBox
+    Friend WithEvents чкОпись As System.Windows.Forms.CheckBox
+    Friend WithEvents чкПолис As System.Windows.Forms.CheckBox
+    Friend WithEvents чкДогКупли As System.Windows.Forms.CheckBox
+    Friend WithEvents чкДогЗалог As System.Windows.Forms.CheckBox
+    Friend WithEvents тхтПродСотТел As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents тхтПродДомТел As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents тхтПокДомТел As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents тхтПокСотТел As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents тхтНомерПакета As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents тхтПроценты As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents тхтПроцентМинПлатеж As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents тхтНомерДоговора As KsTxtNumber
+    Friend WithEvents тхтПокПасНомер As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents тхтПокПасСерия As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents тхтНомерОпись As KsTxtNumber
+    Friend WithEvents тхтНомерПолис As KsTxtNumber
+    Friend WithEvents тхтНомерЗалог As KsTxtNumber
+End Class
