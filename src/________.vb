@@ -26,9 +26,9 @@ Partial Public Class ОсновнаяФорма
 
                 ' Same steps and seed as in ФормаРегистрации; if one side changes, a key accepted
                 ' there is rejected here.
-                Dim sdi As New СДИ
-                sdi.ПроверитьКлюч(СДИ.ВидКлюча.Основной)
-                результ = sdi.КлючПродавцаRC2426(Ключ, нсди1)
+                Dim sdi As New ClassCrypto
+                sdi.SetServiceProvider(ClassCrypto.ServiceProviderEnum.RC2)
+                результ = sdi.Decrypting(Ключ, нсди1)
                 проверка = ""
 
                 проверка = название & ФИО & Адрес

@@ -273,6 +273,46 @@ Partial Public Class ОсновнаяФорма
         Catch ex As Exception
         End Try
     End Sub
+    ' Таблицы документов: каждая встаёт на место своей метки в активном документе
+    Private Sub ТаблицаПокупок(ByVal xWord As Word.Application)
+        ТаблицаИзСетки(xWord, "<табл_пок>", dgwBasket, 0, 1, 2, 3, 4, 5, 6)
+    End Sub
+    Private Sub ТаблицаЗалог(ByVal xWord As Word.Application)
+        ТаблицаИзСетки(xWord, "<табл_залог>", dgwBasket, 0, 1, 2, 3, 6)
+    End Sub
+    Private Sub ТаблицаПлатежи(ByVal xWord As Word.Application)
+        ТаблицаИзСетки(xWord, "<табл_плат>", дгПлатежи, 0, 1, 2)
+    End Sub
+    Private Sub ТаблицаОпись(ByVal xWord As Word.Application)
+        ТаблицаИзСетки(xWord, "<табл_опись>", dgwBasket, 0, 3, 5, 4, 6)
+    End Sub
+
+    ''' <summary>
+    ''' Finds xKey in the active document and puts a table on the found range: a header row from
+    ''' the columns' HeaderText, then one row for each grid row (the new-row placeholder left out).
+    ''' A document without xKey stays as it is; errors are swallowed as in SearchAndReplace2.
+    ''' </summary>
+    Private Sub ТаблицаИзСетки(ByVal xWord As Word.Application, ByVal xKey As String, _
+                               ByVal tabl As DataGridView, ByVal ParamArray Колонки() As Integer)
+        Try
+            Dim rng As Word.Range = xWord.ActiveDocument.Content
+            rng.Find.ClearFormatting()
+            rng.Find.Text = xKey
+            If Not rng.Find.Execute() Then Exit Sub
+            Dim Строки As New List(Of DataGridViewRow)
+            For Each row As DataGridViewRow In tabl.Rows
+                If Not row.IsNewRow Then Строки.Add(row)
+            Next
+            Dim tbl As Word.Table = xWord.ActiveDocument.Tables.Add(rng, Строки.Count + 1, Колонки.Length)
+            For col As Integer = 0 To Колонки.Length - 1
+                tbl.Cell(1, col + 1).Range.Text = tabl.Columns(Колонки(col)).HeaderText
+                For i As Integer = 0 To Строки.Count - 1
+                    tbl.Cell(i + 2, col + 1).Range.Text = Convert.ToString(Строки(i).Cells(Колонки(col)).Value)
+                Next
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
     Private Sub ВыходToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ВыходToolStripMenuItem.Click
         Me.дтпДатаПокета.Focus()
         setting = Nothing
@@ -313,6 +353,8 @@ Partial Public Class ОсновнаяФорма
     ''' row gets number 1.
     ''' </summary>
     Private Sub dgwBasket_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgwBasket.UserAddedRow
+        ' Mono also raises this event when the empty grid first selects its new row: no row above it yet.
+        If e.Row.Index = 0 Then Exit Sub
         'чтобы не загружались предыдущие данные
         dgwBasket.Rows.Item(e.Row.Index - 1).Cells(0).Value = dgwBasket.Rows.Count - 1
         'Дефолтно заполняемая ячейка

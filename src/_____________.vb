@@ -11,7 +11,7 @@ Module МодульЗапуска
     ''' Stays True when the settings file is missing or defXpStyle is unreadable.
     ''' </summary>
     Private XpStyle As Boolean = True 'временная
-    Private авд As String = ""
+    Private авд As String = "0"
     Sub main()
         Dim событие_ As Boolean = True
         If File.Exists(FileSetting) Then
@@ -164,9 +164,9 @@ Module МодульЗапуска
             Else
                 рез_ = ""
                 Dim тек_код_ As String = "957" & сум
-                Dim код2 As New _74рт56ро34456345345
-                код2.a(_74рт56ро34456345345._гРон778РОРП7орорпо._432тььиоРоортим)
-                рез_ = код2._врп67ро57РП65ар(код_, тек_код_)
+                Dim код2 As New ClassCrypto
+                код2.SetServiceProvider(ClassCrypto.ServiceProviderEnum.RC2)
+                рез_ = код2.Decrypting(код_, тек_код_)
                 рез2_ = име_ & фио_ & адрес_
                 ' Exact, case-sensitive comparison, so any edit to the seller name, FIO or address
                 ' invalidates the key.

@@ -53,9 +53,9 @@ Partial Public Class ФормаРегистрации
             проверка = ""
             нсди1 = "957" & сум
             ' These steps and the seed must match ОсновнаяФорма, or the two checks disagree.
-            Dim sdi As New СДИ
-            sdi.ПроверитьКлюч(СДИ.ВидКлюча.Основной)
-            проверка = sdi.КлючПродавцаRC2426(ключ, нсди1)
+            Dim sdi As New ClassCrypto
+            sdi.SetServiceProvider(ClassCrypto.ServiceProviderEnum.RC2)
+            проверка = sdi.Decrypting(ключ, нсди1)
             сверка = Me.тхтПродавец.Text.Trim & Me.тхтПродФИО.Text.Trim & Me.тхтПродАдрес.Text.Trim
             If проверка = сверка Then
                 MsgBox("Регистрационные данные приняты! " & vbCrLf & vbCrLf & "Данная копия принадлежит" & vbCrLf & vbCrLf & "Продавец:         " & Me.тхтПродавец.Text.Trim & vbCrLf & "Ф.И.О.:              " & Me.тхтПродФИО.Text.Trim & vbCrLf & "Адрес:               " & Me.тхтПродАдрес.Text.Trim, MsgBoxStyle.Information, "Успешная регистрация!")
