@@ -537,8 +537,9 @@ Partial Public Class ОсновнаяФорма
             x1 = Convert.ToByte(xs.Substring(xs.Length - Глубина - 1, 1))
 
             If Беззн >= 5 Then x1 += 1
-            результат = xs.Substring(0, xs.Length - Глубина - 1) & x1
-            результат = результат.PadRight(xs.Length, "0"c)
+            ' Added as a number, so an x1 of 10 carries into the digits before it (1996.67 gives 2000.00).
+            результат = (Val(xs.Substring(0, xs.Length - Глубина - 1)) * 10 + x1).ToString
+            результат = результат & New String("0"c, Глубина)
             Return Convert.ToDouble(результат) / 100
         Catch ex As Exception
         End Try

@@ -365,7 +365,7 @@ Partial Public Class ОсновнаяФорма
     End Sub
     ' Дата полиса
     Private Sub дтпДатаПолис_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles дтпДатаПолис.ValueChanged
-        дтпДатаОпись.Text = дтпДатаПолис.Value
+        дтпДатаОпись.Value = дтпДатаПолис.Value
         ПакетСохранён = False
     End Sub
     ' Минимальный платеж Проверка на минимальную сумму

@@ -75,7 +75,7 @@ Module МодульЗапуска
         Dim _номер As String = Номер.ToString
         frm.тхтСумма.Text = Format(0, "N")
         frm.тхтНомерПакета.Text = _номер
-        frm.дтпДатаПокета.Text = Now
+        frm.дтпДатаПокета.Value = Now
         frm.тхтПроценты.Text = Convert.ToString(setting.GetAppSetting("defProcent"))
         frm.кбРассрочка.Text = Convert.ToString(setting.GetAppSetting("defRassrochka"))
         frm.тхтПроцентМинПлатеж.Text = Convert.ToString(setting.GetAppSetting("defMinProc"))
@@ -95,12 +95,12 @@ Module МодульЗапуска
         frm.тхтПокИмя.Text = ""
         frm.тхтПокОтчество.Text = ""
         ' The buyer's birth date starts at exactly 18 years before today.
-        frm.дтпПокРождения.Text = Now.AddYears(-18)
+        frm.дтпПокРождения.Value = Now.AddYears(-18)
         frm.тхтПокМестоРождения.Text = ""
         frm.тхтПокПасСерия.Text = ""
         frm.тхтПокПасНомер.Text = ""
         frm.тхтПокПасВыдан.Text = ""
-        frm.дтпПокПасВыдан.Text = Now
+        frm.дтпПокПасВыдан.Value = Now
         frm.тхтПокАдресРегистр.Text = ""
         frm.тхтПокАдресРеал.Text = ""
         frm.тхтПокДомТел.Text = ""
@@ -118,11 +118,11 @@ Module МодульЗапуска
         frm.тхтНомерЗалог.Text = _номер
         frm.тхтНомерПолис.Text = _номер
         frm.тхтНомерОпись.Text = _номер
-        frm.дтпДатаЗаявления.Text = Now
-        frm.дтпДатаДогКупли.Text = Now
-        frm.дтпДатаЗалог.Text = Now
-        frm.дтпДатаПолис.Text = Now
-        frm.дтпДатаОпись.Text = Now
+        frm.дтпДатаЗаявления.Value = Now
+        frm.дтпДатаДогКупли.Value = Now
+        frm.дтпДатаЗалог.Value = Now
+        frm.дтпДатаПолис.Value = Now
+        frm.дтпДатаОпись.Value = Now
 
     End Sub
 

@@ -39,7 +39,7 @@ Module Программа
                 For Each окно As Form In Application.OpenForms.Cast(Of Form).ToList()
                     Dim тип As Type = окно.GetType()
                     If тип.Name = "MessageBoxForm" Then
-                        Сообщения.Add(окно.Text & ": " & CStr(тип.GetField("msgbox_text", Скрытые).GetValue(окно)))
+                        Сообщения.Add(Н(окно.Text & ": " & CStr(тип.GetField("msgbox_text", Скрытые).GetValue(окно))))
                         окно.Close()
                     ElseIf ПриОкнах.ContainsKey(тип) AndAlso окно.Visible Then
                         Dim шаг As Action(Of Form) = ПриОкнах(тип)
@@ -72,6 +72,11 @@ Module Программа
             If ошибка Is Nothing Then ошибка = ex
             Return False
         End Try
+    End Function
+
+    ''' <summary>The text with the culture's no-break group separators as plain spaces.</summary>
+    Function Н(ByVal текст As String) As String
+        Return текст.Replace(ChrW(160), " "c)
     End Function
 
     ''' <summary>Lets the message loop run for the given time.</summary>
@@ -107,5 +112,25 @@ Module Программа
         поле.Focus()
         поле.Text = текст
         поле.FindForm().SelectNextControl(поле, True, True, True, True)
+    End Sub
+End Module
+
+''' <summary>Enters goods in the basket grid the way its user does: name first, then price and quantity.</summary>
+Module Корзина
+    Sub ДобавитьТовар(ByVal окно As ОсновнаяФорма, ByVal название As String, ByVal цена As String, Optional ByVal количество As String = "")
+        Dim сетка As DataGridView = окно.dgwBasket
+        окно.ткЗакладки.SelectedIndex = 1
+        сетка.Focus()
+        ВвестиВЯчейку(сетка, сетка.NewRowIndex, 3, название)
+        Dim строка As Integer = сетка.NewRowIndex - 1
+        ВвестиВЯчейку(сетка, строка, 4, цена)
+        If количество <> "" Then ВвестиВЯчейку(сетка, строка, 5, количество)
+    End Sub
+
+    Sub ВвестиВЯчейку(ByVal сетка As DataGridView, ByVal строка As Integer, ByVal колонка As Integer, ByVal текст As String)
+        сетка.CurrentCell = сетка.Rows(строка).Cells(колонка)
+        сетка.BeginEdit(True)
+        сетка.EditingControl.Text = текст
+        сетка.EndEdit()
     End Sub
 End Module
