@@ -1,5 +1,3 @@
-Imports System.Xml
-
 Namespace Global.IxreFen.Dll.XmlSetting
 
     ''' <summary>
@@ -7,28 +5,28 @@ Namespace Global.IxreFen.Dll.XmlSetting
     ''' </summary>
     Public Class ConfigFileHelper
         Private ReadOnly ИмяФайла As String
-        Private ReadOnly Документ As New XmlDocument
+        Private ReadOnly Документ As New Xml.XmlDocument
 
         Public Sub New(ByVal fileName As String)
             ИмяФайла = fileName
             Документ.Load(fileName)
         End Sub
 
-        Private Function Узел(ByVal key As String) As XmlElement
-            For Each элемент As XmlElement In Документ.SelectNodes("/configuration/appSettings/add")
+        Private Function Узел(ByVal key As String) As Xml.XmlElement
+            For Each элемент As Xml.XmlElement In Документ.SelectNodes("/configuration/appSettings/add")
                 If элемент.GetAttribute("key") = key Then Return элемент
             Next
             Return Nothing
         End Function
 
         Public Function GetAppSetting(ByVal key As String) As String
-            Dim элемент As XmlElement = Узел(key)
+            Dim элемент As Xml.XmlElement = Узел(key)
             If элемент Is Nothing Then Return Nothing
             Return элемент.GetAttribute("value")
         End Function
 
         Public Sub ChangeAppSetting(ByVal key As String, ByVal value As String)
-            Dim элемент As XmlElement = Узел(key)
+            Dim элемент As Xml.XmlElement = Узел(key)
             If элемент Is Nothing Then
                 элемент = Документ.CreateElement("add")
                 элемент.SetAttribute("key", key)

@@ -52,14 +52,16 @@ Public Class ЗапускТесты
     End Sub
 
     <Fact>
-    Public Sub ПомощьИСайт_ОшибкаОболочкиВСообщении()
+    Public Sub Помощь_ФайлСправкиРядомОшибкаОболочкиВСообщении()
         Assert.True(File.Exists(Path.Combine(Папка, "help.chm")))
-        Запустить(Sub(окно)
-                      окно.ПомощьToolStripMenuItem.PerformClick()
-                      окно.СайтПрограммыToolStripMenuItem.PerformClick()
-                      Подождать(200)
-                  End Sub)
-        Assert.Equal(2, Сообщения.Count)
+        Запустить(Sub(окно) окно.ПомощьToolStripMenuItem.PerformClick())
+        Assert.Equal("IxreFenProgrammDocumentEditor: Access denied", Сообщения.Single())
+    End Sub
+
+    <Fact>
+    Public Sub СайтПрограммы_ОшибкаОболочкиВСообщении()
+        Запустить(Sub(окно) окно.СайтПрограммыToolStripMenuItem.PerformClick())
+        Assert.Equal("IxreFenProgrammDocumentEditor: Cannot find the specified file", Сообщения.Single())
     End Sub
 
     <Fact>
