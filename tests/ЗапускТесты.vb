@@ -5,7 +5,7 @@ Public Class ЗапускТесты
         File.Copy(Path.Combine(Папка, "setting.original.xml"), ФайлНастроек(), True)
         Dim настройки As New IxreFen.Dll.XmlSetting.ConfigFileHelper(ФайлНастроек())
         настройки.ChangeAppSetting("docNum", "41")
-        Directory.Delete(Path.Combine(Папка, "документы"), True)
+        If Directory.Exists(Path.Combine(Папка, "документы")) Then Directory.Delete(Path.Combine(Папка, "документы"), True)
         Запустить(Sub(окно)
                       Assert.Equal("Редактор документов (Версия 1.0.0.0) - Программа не зарегистрированна!", окно.Text)
                       Assert.Equal("Программа готова к работе!", окно.СтрокаСостояния.Items(0).Text)

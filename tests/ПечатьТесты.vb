@@ -46,8 +46,9 @@ Public Class ПечатьТесты
 
     <Fact>
     Public Sub Печать_БезОтчестваОтказ()
-        Dim было As Integer = Directory.GetDirectories(Path.Combine(Папка, "документы")).Length
+        Dim было As Integer
         Запустить(Sub(окно)
+                      было = Directory.GetDirectories(Path.Combine(Папка, "документы")).Length
                       Покупатель(окно, " ")
                       окно.ткЗакладки.SelectedIndex = 1
                       окно.кмдПечатьВсе.PerformClick()
