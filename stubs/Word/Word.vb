@@ -53,7 +53,7 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Document
         Public ReadOnly Property FullName As String
-        Public ReadOnly Property Tables As New Tables(Me)
+        Public ReadOnly Property Tables As New Tables
         Friend Text As String
 
         Friend Sub New(ByVal fileName As String)
@@ -146,11 +146,6 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Tables
         Inherits List(Of Table)
-        Private ReadOnly Doc As Document
-
-        Friend Sub New(ByVal doc As Document)
-            Me.Doc = doc
-        End Sub
 
         Friend Function Marker(ByVal index As Integer) As String
             Return ChrW(&HE000 + index)
