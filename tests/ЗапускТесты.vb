@@ -2,7 +2,7 @@ Public Class ЗапускТесты
 
     <Fact>
     Public Sub Старт_ДемоРежим_НомерПакетаЧасыИПапка()
-        File.Copy(Path.Combine(Папка, "setting.original.xml"), ФайлНастроек(), True)
+        СвежиеНастройки()
         Dim настройки As New IxreFen.Dll.XmlSetting.ConfigFileHelper(ФайлНастроек())
         настройки.ChangeAppSetting("docNum", "41")
         If Directory.Exists(Path.Combine(Папка, "документы")) Then Directory.Delete(Path.Combine(Папка, "документы"), True)

@@ -15,6 +15,11 @@ Module Программа
         Return Path.Combine(Папка, "setting.xml")
     End Function
 
+    ''' <summary>Puts the shipped setting.xml back beside the program.</summary>
+    Sub СвежиеНастройки()
+        File.Copy(Path.Combine(Папка, "setting.original.xml"), ФайлНастроек(), True)
+    End Sub
+
     Function Настройка(ByVal ключ As String) As String
         Return New IxreFen.Dll.XmlSetting.ConfigFileHelper(ФайлНастроек()).GetAppSetting(ключ)
     End Function
@@ -29,7 +34,7 @@ Module Программа
     ''' main returns. Without новыеНастройки the setting.xml left by the last run is used.
     ''' </summary>
     Sub Запустить(ByVal действие As Action(Of ОсновнаяФорма), Optional ByVal новыеНастройки As Boolean = True)
-        If новыеНастройки Then File.Copy(Path.Combine(Папка, "setting.original.xml"), ФайлНастроек(), True)
+        If новыеНастройки Then СвежиеНастройки()
         Сообщения.Clear()
         Dim ошибка As Exception = Nothing
         Dim начато As Boolean = False
