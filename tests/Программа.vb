@@ -46,7 +46,7 @@ Module Программа
                     If тип.Name = "MessageBoxForm" Then
                         Сообщения.Add(Н(окно.Text & ": " & CStr(тип.GetField("msgbox_text", Скрытые).GetValue(окно))))
                         окно.Close()
-                    ElseIf ПриОкнах.ContainsKey(тип) AndAlso окно.Visible Then
+                    ElseIf ПриОкнах.ContainsKey(тип) AndAlso окно.Visible AndAlso Показано(окно) Then
                         Dim шаг As Action(Of Form) = ПриОкнах(тип)
                         ПриОкнах.Remove(тип)
                         окно.BeginInvoke(Sub() If Not Выполнить(Sub() шаг(окно), ошибка) Then окно.Close())
@@ -68,6 +68,14 @@ Module Программа
         End Try
         If ошибка IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ошибка).Throw()
     End Sub
+
+    ''' <summary>
+    ''' True once Mono has raised the window's Shown event, so after its Load: a Load that calls
+    ''' DoEvents lets the timer see the window visible before its texts are set.
+    ''' </summary>
+    Private Function Показано(ByVal окно As Form) As Boolean
+        Return CBool(GetType(Form).GetField("shown_raised", Скрытые).GetValue(окно))
+    End Function
 
     Private Function Выполнить(ByVal шаг As Action, ByRef ошибка As Exception) As Boolean
         Try
