@@ -33,6 +33,7 @@ Partial Class KsTxtMoney
         'KsTxtMoney
         '
         Me.Size = New System.Drawing.Size(166, 20)
+        Me.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ResumeLayout(False)
 
     End Sub

@@ -15,7 +15,7 @@ Public Class KsTxtMoney
             If MyBase.Text = "" Then
                 Exit Sub
             End If
-            MyBase.Text = Format(Convert.ToDouble(MyBase.Text.Replace(".", ",")), "N")
+            MyBase.Text = Format(Convert.ToDouble(MyBase.Text.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)), "N")
         Catch ex As Exception
             MyBase.Text = ""
         End Try

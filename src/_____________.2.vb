@@ -156,58 +156,62 @@ Partial Public Class ОсновнаяФорма
 
         WordApp.Visible = False
         Application.DoEvents()
-        For xIndex = 0 To xFiles.Length - 1
-            Application.DoEvents()
-            frmOutput.Событие.Text = "Обработка файла: " & xFiles(xIndex)
-            СтрокаСостояния.Items(0).Text = "Обработка файла: " & xFiles(xIndex)
-            ' The opened file becomes the active document, which is the one the Selection-based
-            ' replace and the table builders edit.
-            WordApp.Documents.Open(xFiles(xIndex))   'открываем файл
-            numIndex = 0
-            Application.DoEvents()
-            ' Every key in Список is applied to every document. The table keys build tables
-            ' instead of doing a text replace.
-            For numIndex = 0 To Список.Count - 1
-                Dim kz As КлючЗначение = New КлючЗначение()
-                kz = CType(Список(numIndex), КлючЗначение)
-                Select Case kz.Ключ.ToString
-                    Case "<табл_пок>"
-                        Application.DoEvents()
-                        frmOutput.Событие.Text = "Заполнение таблицы: товар"
-                        СтрокаСостояния.Items(0).Text = "Заполнение таблицы: товар"
-                        Application.DoEvents()
-                        ТаблицаПокупок(WordApp)
-                    Case "<табл_залог>"
-                        Application.DoEvents()
-                        frmOutput.Событие.Text = "Заполнение таблицы: залог"
-                        СтрокаСостояния.Items(0).Text = "Заполнение таблицы: залог"
-                        Application.DoEvents()
-                        ТаблицаЗалог(WordApp)
-                    Case "<табл_плат>"
-                        Application.DoEvents()
-                        frmOutput.Событие.Text = "Заполнение таблицы: платежи"
-                        СтрокаСостояния.Items(0).Text = "Заполнение таблицы: платежи"
-                        Application.DoEvents()
-                        ТаблицаПлатежи(WordApp)
-                    Case "<табл_опись>"
-                        Application.DoEvents()
-                        frmOutput.Событие.Text = "Заполнение таблицы: опись"
-                        СтрокаСостояния.Items(0).Text = "Заполнение таблицы: опись"
-                        ТаблицаОпись(WordApp)
-                    Case Else
-                        Application.DoEvents()
-                        frmOutput.Событие.Text = "Обработка переменных"
-                        СтрокаСостояния.Items(0).Text = "Обработка переменных"
-                        Application.DoEvents()
-                        SearchAndReplace2(WordApp, kz.Ключ.ToString, kz.Значение.ToString)
-                End Select
+        Try
+            For xIndex = 0 To xFiles.Length - 1
+                Application.DoEvents()
+                frmOutput.Событие.Text = "Обработка файла: " & xFiles(xIndex)
+                СтрокаСостояния.Items(0).Text = "Обработка файла: " & xFiles(xIndex)
+                ' The opened file becomes the active document, which is the one the Selection-based
+                ' replace and the table builders edit.
+                WordApp.Documents.Open(xFiles(xIndex))   'открываем файл
+                numIndex = 0
+                Application.DoEvents()
+                ' Every key in Список is applied to every document. The table keys build tables
+                ' instead of doing a text replace.
+                For numIndex = 0 To Список.Count - 1
+                    Dim kz As КлючЗначение = New КлючЗначение()
+                    kz = CType(Список(numIndex), КлючЗначение)
+                    Select Case kz.Ключ.ToString
+                        Case "<табл_пок>"
+                            Application.DoEvents()
+                            frmOutput.Событие.Text = "Заполнение таблицы: товар"
+                            СтрокаСостояния.Items(0).Text = "Заполнение таблицы: товар"
+                            Application.DoEvents()
+                            ТаблицаПокупок(WordApp)
+                        Case "<табл_залог>"
+                            Application.DoEvents()
+                            frmOutput.Событие.Text = "Заполнение таблицы: залог"
+                            СтрокаСостояния.Items(0).Text = "Заполнение таблицы: залог"
+                            Application.DoEvents()
+                            ТаблицаЗалог(WordApp)
+                        Case "<табл_плат>"
+                            Application.DoEvents()
+                            frmOutput.Событие.Text = "Заполнение таблицы: платежи"
+                            СтрокаСостояния.Items(0).Text = "Заполнение таблицы: платежи"
+                            Application.DoEvents()
+                            ТаблицаПлатежи(WordApp)
+                        Case "<табл_опись>"
+                            Application.DoEvents()
+                            frmOutput.Событие.Text = "Заполнение таблицы: опись"
+                            СтрокаСостояния.Items(0).Text = "Заполнение таблицы: опись"
+                            ТаблицаОпись(WordApp)
+                        Case Else
+                            Application.DoEvents()
+                            frmOutput.Событие.Text = "Обработка переменных"
+                            СтрокаСостояния.Items(0).Text = "Обработка переменных"
+                            Application.DoEvents()
+                            SearchAndReplace2(WordApp, kz.Ключ.ToString, kz.Значение.ToString)
+                    End Select
+                Next
+                WordApp.Documents.Close()
             Next
-            WordApp.Documents.Close()
-        Next
+        Finally
+            ' Word is quit even when a file fails to open or fill, so no hidden Word stays running.
+            WordApp.Quit()
+        End Try
         Application.DoEvents()
         frmOutput.Событие.Text = "Открытие папки с документами"
         СтрокаСостояния.Items(0).Text = ""
-        WordApp.Quit()
         oProc = New Process()
         Application.DoEvents()
         СтрокаСостояния.Items(0).Text = "Открытие папки с документами"
@@ -393,9 +397,9 @@ Partial Public Class ОсновнаяФорма
                     'устанавливаем формат
                     Try
                         ' Going by the code, cell 4 holds the price and cell 5 the quantity. The
-                        ' dot is turned into a comma so that either separator parses under a
-                        ' comma-decimal culture, e.g. "1500.5" shows as 1 500,50.
-                        cost = Convert.ToDouble(str.Replace(".", ","))
+                        ' dot is turned into the culture's decimal separator, so either one parses
+                        ' under a comma-decimal culture, e.g. "1500.5" shows as 1 500,50.
+                        cost = Convert.ToDouble(str.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
                         dgwBasket.Rows(rowIndex).Cells(4).Value = Format(cost, "N")
                     Catch ex As Exception
                         dgwBasket.Rows(rowIndex).Cells(4).Value = cost.ToString
@@ -579,13 +583,13 @@ Partial Public Class ОсновнаяФорма
         'с какой даты будут вычисляться месяцы кредита (дата заявления+1,2,3...)
         Dim dta As Date = CDate(дтпДатаЗаявления.Text), i As Integer = 0
         ' Each payment is an equal principal share plus interest on the current remainder. The
-        ' remainder is reduced by the whole payment, and the loop stops early once it reaches
-        ' zero.
+        ' remainder is reduced by the principal share only, so it reaches zero with the last
+        ' month.
         For i = 1 To months
             percentPay = Остаток * percent
             'платеж за месяец(он ежемесячный) состоит из основного платежа + процентов за не выплаченную сумму за этот месяц 
             Dim plat As Double = midPlat + percentPay
-            Остаток = Остаток - plat
+            Остаток = Остаток - midPlat
             'заполняем таблицу платежей на основании полученных значений
             дгПлатежи.Rows.Add()
             дгПлатежи.Rows(дгПлатежи.RowCount - 2).Cells(0).Value = i

@@ -94,14 +94,14 @@ Partial Public Class ОсновнаяФорма
         If e.KeyCode = Keys.Enter Then чкЗаявление.Select()
     End Sub
     Private Sub чкЗаявление_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles чкЗаявление.KeyDown
-        If e.KeyCode = Keys.Enter Then дтпДатаЗаявления.Select()
+        If e.KeyCode = Keys.Enter Then If чкЗаявление.Checked Then дтпДатаЗаявления.Select() Else чкДогКупли.Select()
     End Sub
     Private Sub дтпДатаЗаявления_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles дтпДатаЗаявления.KeyDown
         If e.KeyCode = Keys.Enter Then чкДогКупли.Select()
     End Sub
     Private Sub чкДогКупли_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles чкДогКупли.KeyDown
-        ' While this checkbox is cleared, the number and date fields it leads to are disabled.
-        If e.KeyCode = Keys.Enter Then тхтНомерДоговора.Select()
+        ' While a checkbox is cleared, its number and date fields are disabled: Enter skips them.
+        If e.KeyCode = Keys.Enter Then If чкДогКупли.Checked Then тхтНомерДоговора.Select() Else чкДогЗалог.Select()
     End Sub
     Private Sub тхтНомерДоговора_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтНомерДоговора.KeyDown
         If e.KeyCode = Keys.Enter Then дтпДатаДогКупли.Select()
@@ -110,7 +110,7 @@ Partial Public Class ОсновнаяФорма
         If e.KeyCode = Keys.Enter Then чкДогЗалог.Select()
     End Sub
     Private Sub чкДогЗалог_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles чкДогЗалог.KeyDown
-        If e.KeyCode = Keys.Enter Then тхтНомерЗалог.Select()
+        If e.KeyCode = Keys.Enter Then If чкДогЗалог.Checked Then тхтНомерЗалог.Select() Else чкПолис.Select()
     End Sub
     Private Sub тхтНомерЗалог_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтНомерЗалог.KeyDown
         If e.KeyCode = Keys.Enter Then дтпДатаЗалог.Select()
@@ -119,7 +119,7 @@ Partial Public Class ОсновнаяФорма
         If e.KeyCode = Keys.Enter Then чкПолис.Select()
     End Sub
     Private Sub чкПолис_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles чкПолис.KeyDown
-        If e.KeyCode = Keys.Enter Then тхтНомерПолис.Select()
+        If e.KeyCode = Keys.Enter Then If чкПолис.Checked Then тхтНомерПолис.Select() Else чкОпись.Select()
     End Sub
     Private Sub тхтНомерПолис_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтНомерПолис.KeyDown
         If e.KeyCode = Keys.Enter Then дтпДатаПолис.Select()
@@ -128,7 +128,7 @@ Partial Public Class ОсновнаяФорма
         If e.KeyCode = Keys.Enter Then чкОпись.Select()
     End Sub
     Private Sub чкОпись_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles чкОпись.KeyDown
-        If e.KeyCode = Keys.Enter Then тхтНомерОпись.Select()
+        If e.KeyCode = Keys.Enter Then If чкОпись.Checked Then тхтНомерОпись.Select() Else кмдПечатьВсе.Select()
     End Sub
     Private Sub тхтНомерОпись_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтНомерОпись.KeyDown
         If e.KeyCode = Keys.Enter Then дтпДатаОпись.Select()
@@ -163,7 +163,7 @@ Partial Public Class ОсновнаяФорма
         Платежи2()
     End Sub
     ' Минимальный платеж (процент)
-    Private Sub тхтПроцентМинПлатеж_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПроцентМинПлатеж.MaskInputRejected
+    Private Sub тхтПроцентМинПлатеж_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПроцентМинПлатеж.TextChanged
         ПакетСохранён = False
 
         Платежи2()
@@ -185,11 +185,11 @@ Partial Public Class ОсновнаяФорма
         ПакетСохранён = False
     End Sub
     ' Тел-н дом
-    Private Sub тхтПродДомТел_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПродДомТел.MaskInputRejected
+    Private Sub тхтПродДомТел_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродДомТел.TextChanged
         ПакетСохранён = False
     End Sub
     ' Тел-н сот.
-    Private Sub тхтПродСотТел_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПродСотТел.MaskInputRejected
+    Private Sub тхтПродСотТел_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродСотТел.TextChanged
         ПакетСохранён = False
     End Sub
     ' Факс
@@ -254,11 +254,11 @@ Partial Public Class ОсновнаяФорма
         ПакетСохранён = False
     End Sub
     ' Серия пасспорта
-    Private Sub тхтПокПасСерия_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПокПасСерия.MaskInputRejected
+    Private Sub тхтПокПасСерия_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПокПасСерия.TextChanged
         ПакетСохранён = False
     End Sub
     ' Номер пасспорта
-    Private Sub тхтПокПасНомер_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПокПасНомер.MaskInputRejected
+    Private Sub тхтПокПасНомер_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПокПасНомер.TextChanged
         ПакетСохранён = False
     End Sub
     ' Дата выдачи пасспорта
@@ -278,11 +278,11 @@ Partial Public Class ОсновнаяФорма
         ПакетСохранён = False
     End Sub
     ' Тел-н дом
-    Private Sub тхтПокДомТел_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПокДомТел.MaskInputRejected
+    Private Sub тхтПокДомТел_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПокДомТел.TextChanged
         ПакетСохранён = False
     End Sub
     ' Тел-н сот
-    Private Sub тхтПокСотТел_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles тхтПокСотТел.MaskInputRejected
+    Private Sub тхтПокСотТел_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПокСотТел.TextChanged
         ПакетСохранён = False
     End Sub
 #End Region
@@ -301,6 +301,8 @@ Partial Public Class ОсновнаяФорма
     ' Дата Заявления
     Private Sub дтпДатаЗаявления_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles дтпДатаЗаявления.ValueChanged
         ПакетСохранён = False
+
+        Платежи2()
     End Sub
     ' Чек-бокс Договор купли-продажи
     Private Sub чкДогКупли_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles чкДогКупли.CheckedChanged
@@ -420,6 +422,8 @@ Partial Public Class ОсновнаяФорма
     ' Изменение процентов
     Private Sub тхтПроценты_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПроценты.TextChanged
         ПакетСохранён = False
+
+        Платежи2()
     End Sub
     Private Sub тхтПроценты_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПроценты.LostFocus
 

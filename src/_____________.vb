@@ -26,7 +26,7 @@ Module МодульЗапуска
             MsgBox("Не найден файл настроек! Сохранение настроек программы невозможно!", _
                    MsgBoxStyle.Critical, "Ошибка загрузки!")
         End If
-        DocumentDirSave()
+        If Not DocumentDirSave() Then Exit Sub
 
 
         Dim frm1 As New ОсновнаяФорма
@@ -108,6 +108,7 @@ Module МодульЗапуска
         frm.dgwBasket.Rows.Clear()
         frm.дгПлатежи.Rows.Clear()
         frm.тхтМинПлат.Text = Format(0, "N")
+        frm.тхтСтрахСумма.Text = Format(0, "N")
         frm.чкЗаявление.Checked = True
         frm.чкДогКупли.Checked = True
         frm.чкДогЗалог.Checked = True

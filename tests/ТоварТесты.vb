@@ -33,6 +33,10 @@ Public Class ТоварТесты
                       Assert.Equal(3, Строки(окно.дгПлатежи).Length)
                       Ввести(окно.тхтСтрахПроцент2, "2")
                       Assert.Equal("80,02", Н(окно.тхтСтрахСумма.Text))
+                      ' The interest and the application date (set from the package date) rebuild it too.
+                      Ввести(окно.тхтПроценты, "12")
+                      окно.дтпДатаПокета.Value = #1/31/2027#
+                      Assert.Equal({"1;28 февраля 2027 г.;960,00", "2;31 марта 2027 г.;960,00", "3;30 апреля 2027 г.;964,72"}, Строки(окно.дгПлатежи))
                   End Sub)
     End Sub
 
@@ -81,6 +85,17 @@ Public Class ТоварТесты
                       ' Emptied, then the schedule's input check puts 0 into the empty percent.
                       Ввести(поле, "abc")
                       Assert.Equal("0", поле.Text)
+                      ' Under a culture with a decimal point the point stays the decimal separator, here and in the price.
+                      Dim культура As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                      Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                      Try
+                          Ввести(поле, "2.5")
+                          Assert.Equal("2.50", поле.Text)
+                          ДобавитьТовар(окно, "Диван", "1500.5")
+                          Assert.Equal("1,500.50", окно.dgwBasket.Rows(0).Cells(4).Value)
+                      Finally
+                          Threading.Thread.CurrentThread.CurrentCulture = культура
+                      End Try
                   End Sub)
     End Sub
 
