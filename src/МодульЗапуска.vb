@@ -75,7 +75,7 @@ Module МодульЗапуска
         Dim _номер As String = Номер.ToString
         frm.тхтСумма.Text = Format(0, "N")
         frm.тхтНомерПакета.Text = _номер
-        frm.дтпДатаПокета.Value = Now
+        frm.дтпДатаПакета.Value = Now
         frm.тхтПроценты.Text = Convert.ToString(setting.GetAppSetting("defProcent"))
         frm.кбРассрочка.Text = Convert.ToString(setting.GetAppSetting("defRassrochka"))
         frm.тхтПроцентМинПлатеж.Text = Convert.ToString(setting.GetAppSetting("defMinProc"))
@@ -90,7 +90,7 @@ Module МодульЗапуска
         frm.тхтПродВеб.Text = Convert.ToString(setting.GetAppSetting("defWww"))
         frm.тхтОтвЛицо.Text = Convert.ToString(setting.GetAppSetting("defOtvet"))
         frm.тхтСтрахПредставитель.Text = Convert.ToString(setting.GetAppSetting("defResponsible"))
-        frm.тхтСтрахПроцент2.Text = Convert.ToString(setting.GetAppSetting("defStraxProc"))
+        frm.тхтСтрахПроцент.Text = Convert.ToString(setting.GetAppSetting("defStraxProc"))
         frm.тхтПокФам.Text = ""
         frm.тхтПокИмя.Text = ""
         frm.тхтПокОтчество.Text = ""

@@ -21,7 +21,7 @@ Partial Class ОсновнаяФорма
         Me.Время = New System.Windows.Forms.ToolStripStatusLabel
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.ВерхняяПанель = New System.Windows.Forms.Panel
-        Me.дтпДатаПокета = New System.Windows.Forms.DateTimePicker
+        Me.дтпДатаПакета = New System.Windows.Forms.DateTimePicker
         Me.Label2 = New System.Windows.Forms.Label
         Me.тхтНомерПакета = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
@@ -89,7 +89,7 @@ Partial Class ОсновнаяФорма
         Me.Label16 = New System.Windows.Forms.Label
         Me.Label15 = New System.Windows.Forms.Label
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
-        Me.тхтСтрахПроцент2 = New KsTxtMoney
+        Me.тхтСтрахПроцент = New KsTxtMoney
         Me.Label43 = New System.Windows.Forms.Label
         Me.тхтСтрахПредставитель = New System.Windows.Forms.TextBox
         Me.Label42 = New System.Windows.Forms.Label
@@ -100,7 +100,7 @@ Partial Class ОсновнаяФорма
         Me.Label45 = New System.Windows.Forms.Label
         Me.Label44 = New System.Windows.Forms.Label
         Me.ОплаченоПроцент = New System.Windows.Forms.Label
-        Me.dfsdf = New System.Windows.Forms.Label
+        Me.Label46 = New System.Windows.Forms.Label
         Me.Label41 = New System.Windows.Forms.Label
         Me.дгПлатежи = New System.Windows.Forms.DataGridView
         Me.col1 = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -150,7 +150,7 @@ Partial Class ОсновнаяФорма
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel
         Me.Меню = New System.Windows.Forms.MenuStrip
-        Me.ФайлToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ПакетToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.НовыйПакетToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator
         Me.ВыходToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -204,7 +204,7 @@ Partial Class ОсновнаяФорма
         '
         'ВерхняяПанель
         '
-        Me.ВерхняяПанель.Controls.Add(Me.дтпДатаПокета)
+        Me.ВерхняяПанель.Controls.Add(Me.дтпДатаПакета)
         Me.ВерхняяПанель.Controls.Add(Me.Label2)
         Me.ВерхняяПанель.Controls.Add(Me.тхтНомерПакета)
         Me.ВерхняяПанель.Controls.Add(Me.Label1)
@@ -214,14 +214,14 @@ Partial Class ОсновнаяФорма
         Me.ВерхняяПанель.Size = New System.Drawing.Size(692, 41)
         Me.ВерхняяПанель.TabIndex = 2
         '
-        'дтпДатаПокета
+        'дтпДатаПакета
         '
-        Me.дтпДатаПокета.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.дтпДатаПокета.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.дтпДатаПокета.Location = New System.Drawing.Point(251, 11)
-        Me.дтпДатаПокета.Name = "дтпДатаПокета"
-        Me.дтпДатаПокета.Size = New System.Drawing.Size(152, 20)
-        Me.дтпДатаПокета.TabIndex = 2
+        Me.дтпДатаПакета.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.дтпДатаПакета.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.дтпДатаПакета.Location = New System.Drawing.Point(251, 11)
+        Me.дтпДатаПакета.Name = "дтпДатаПакета"
+        Me.дтпДатаПакета.Size = New System.Drawing.Size(152, 20)
+        Me.дтпДатаПакета.TabIndex = 2
         '
         'Label2
         '
@@ -927,7 +927,7 @@ Partial Class ОсновнаяФорма
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.тхтСтрахПроцент2)
+        Me.GroupBox4.Controls.Add(Me.тхтСтрахПроцент)
         Me.GroupBox4.Controls.Add(Me.Label43)
         Me.GroupBox4.Controls.Add(Me.тхтСтрахПредставитель)
         Me.GroupBox4.Controls.Add(Me.Label42)
@@ -939,17 +939,17 @@ Partial Class ОсновнаяФорма
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Страховщик"
         '
-        'тхтСтрахПроцент2
+        'тхтСтрахПроцент
         '
-        Me.тхтСтрахПроцент2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.тхтСтрахПроцент2.Location = New System.Drawing.Point(137, 45)
-        Me.тхтСтрахПроцент2.MaxLength = 5
-        Me.тхтСтрахПроцент2.Name = "тхтСтрахПроцент2"
-        Me.тхтСтрахПроцент2.Size = New System.Drawing.Size(38, 20)
-        Me.тхтСтрахПроцент2.TabIndex = 32
-        Me.тхтСтрахПроцент2.Text = "0,57"
-        Me.тхтСтрахПроцент2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.ToolTip1.SetToolTip(Me.тхтСтрахПроцент2, "Страховой тариф (заполняется страховщиком)")
+        Me.тхтСтрахПроцент.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.тхтСтрахПроцент.Location = New System.Drawing.Point(137, 45)
+        Me.тхтСтрахПроцент.MaxLength = 5
+        Me.тхтСтрахПроцент.Name = "тхтСтрахПроцент"
+        Me.тхтСтрахПроцент.Size = New System.Drawing.Size(38, 20)
+        Me.тхтСтрахПроцент.TabIndex = 32
+        Me.тхтСтрахПроцент.Text = "0,57"
+        Me.тхтСтрахПроцент.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ToolTip1.SetToolTip(Me.тхтСтрахПроцент, "Страховой тариф (заполняется страховщиком)")
         '
         'Label43
         '
@@ -1018,7 +1018,7 @@ Partial Class ОсновнаяФорма
         Me.Товар.Controls.Add(Me.ОплаченоПроцент)
         Me.Товар.Controls.Add(Me.тхтСумма)
         Me.Товар.Controls.Add(Me.Label5)
-        Me.Товар.Controls.Add(Me.dfsdf)
+        Me.Товар.Controls.Add(Me.Label46)
         Me.Товар.Controls.Add(Me.Label41)
         Me.Товар.Controls.Add(Me.дгПлатежи)
         Me.Товар.Controls.Add(Me.GroupBox6)
@@ -1060,16 +1060,16 @@ Partial Class ОсновнаяФорма
         Me.ОплаченоПроцент.Size = New System.Drawing.Size(0, 13)
         Me.ОплаченоПроцент.TabIndex = 51
         '
-        'dfsdf
+        'Label46
         '
-        Me.dfsdf.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.dfsdf.AutoSize = True
-        Me.dfsdf.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.dfsdf.Location = New System.Drawing.Point(368, 275)
-        Me.dfsdf.Name = "dfsdf"
-        Me.dfsdf.Size = New System.Drawing.Size(171, 13)
-        Me.dfsdf.TabIndex = 48
-        Me.dfsdf.Text = "Страховая премия (сумма):"
+        Me.Label46.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label46.AutoSize = True
+        Me.Label46.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.Label46.Location = New System.Drawing.Point(368, 275)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(171, 13)
+        Me.Label46.TabIndex = 48
+        Me.Label46.Text = "Страховая премия (сумма):"
         '
         'Label41
         '
@@ -1569,19 +1569,19 @@ Partial Class ОсновнаяФорма
         '
         'Меню
         '
-        Me.Меню.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ФайлToolStripMenuItem, Me.ВидToolStripMenuItem, Me.СправкаToolStripMenuItem})
+        Me.Меню.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ПакетToolStripMenuItem, Me.ВидToolStripMenuItem, Me.СправкаToolStripMenuItem})
         Me.Меню.Location = New System.Drawing.Point(0, 0)
         Me.Меню.Name = "Меню"
         Me.Меню.Size = New System.Drawing.Size(692, 24)
         Me.Меню.TabIndex = 11
         Me.Меню.Text = "MenuStrip1"
         '
-        'ФайлToolStripMenuItem
+        'ПакетToolStripMenuItem
         '
-        Me.ФайлToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.НовыйПакетToolStripMenuItem, Me.ToolStripMenuItem1, Me.ВыходToolStripMenuItem})
-        Me.ФайлToolStripMenuItem.Name = "ФайлToolStripMenuItem"
-        Me.ФайлToolStripMenuItem.Size = New System.Drawing.Size(50, 20)
-        Me.ФайлToolStripMenuItem.Text = "Пакет"
+        Me.ПакетToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.НовыйПакетToolStripMenuItem, Me.ToolStripMenuItem1, Me.ВыходToolStripMenuItem})
+        Me.ПакетToolStripMenuItem.Name = "ПакетToolStripMenuItem"
+        Me.ПакетToolStripMenuItem.Size = New System.Drawing.Size(50, 20)
+        Me.ПакетToolStripMenuItem.Text = "Пакет"
         '
         'НовыйПакетToolStripMenuItem
         '

@@ -16,17 +16,17 @@ Partial Public Class ОсновнаяФорма
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label43 As System.Windows.Forms.Label
-    Friend WithEvents dfsdf As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents тхтСтрахСумма As KsTxtMoney
     Friend WithEvents col1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents тхтСтрахПроцент2 As KsTxtMoney
+    Friend WithEvents тхтСтрахПроцент As KsTxtMoney
     Friend WithEvents СтрокаСостояния As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Меню As System.Windows.Forms.MenuStrip
-    Friend WithEvents ФайлToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ПакетToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents НовыйПакетToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ВыходToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -145,14 +145,14 @@ Partial Public Class ОсновнаяФорма
         ПакетСохранён = False
     End Sub
     ' Дата пакета
-    Private Sub дтпДатаПокета_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles дтпДатаПокета.ValueChanged
+    Private Sub дтпДатаПакета_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles дтпДатаПакета.ValueChanged
         ПакетСохранён = False
 
-        дтпДатаЗаявления.Text = дтпДатаПокета.Text
-        дтпДатаДогКупли.Text = дтпДатаПокета.Text
-        дтпДатаЗалог.Text = дтпДатаПокета.Text
-        дтпДатаПолис.Text = дтпДатаПокета.Text
-        дтпДатаОпись.Text = дтпДатаПокета.Text
+        дтпДатаЗаявления.Text = дтпДатаПакета.Text
+        дтпДатаДогКупли.Text = дтпДатаПакета.Text
+        дтпДатаЗалог.Text = дтпДатаПакета.Text
+        дтпДатаПолис.Text = дтпДатаПакета.Text
+        дтпДатаОпись.Text = дтпДатаПакета.Text
     End Sub
 #End Region
 #Region "Продавец"
@@ -209,24 +209,24 @@ Partial Public Class ОсновнаяФорма
     ' Страхователь
     Private Sub тхтСтрахПредставитель_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтСтрахПредставитель.KeyDown
         ' From the representative the chain goes to the insurance percent.
-        If e.KeyCode = Keys.Enter Then тхтСтрахПроцент2.Select()
+        If e.KeyCode = Keys.Enter Then тхтСтрахПроцент.Select()
     End Sub
     Private Sub тхтСтрахПредставитель_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПредставитель.TextChanged
         ПакетСохранён = False
     End Sub
-    Private Sub тхтСтрахПроцент2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтСтрахПроцент2.KeyDown
+    Private Sub тхтСтрахПроцент_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтСтрахПроцент.KeyDown
         ' After the insurance percent, focus returns to the first buyer field, the surname.
         If e.KeyCode = Keys.Enter Then тхтПокФам.Select()
     End Sub
-    Private Sub тхтСтрахПроцент2_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПроцент2.LostFocus
+    Private Sub тхтСтрахПроцент_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПроцент.LostFocus
         ' Saves the insurance percent as a default every time the field loses focus, whether or
         ' not it changed.
-        setting.ChangeAppSetting("defStraxProc", тхтСтрахПроцент2.Text.ToString)
+        setting.ChangeAppSetting("defStraxProc", тхтСтрахПроцент.Text.ToString)
     End Sub
     ''' <summary>
     ''' Runs on every keystroke, so Платежи2 recalculates while the percent is still being typed.
     ''' </summary>
-    Private Sub тхтСтрахПроцент2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПроцент2.TextChanged
+    Private Sub тхтСтрахПроцент_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПроцент.TextChanged
         ПакетСохранён = False
 
         Платежи2()
@@ -498,10 +498,9 @@ Partial Public Class ОсновнаяФорма
 #End Region
 #Region "Страхователь"
     ''' <summary>
-    ''' The Handles clause binds this handler to тхтСтрахПредставитель despite the shorter method
-    ''' name. The value goes under "defResponsible".
+    ''' The representative is stored under "defResponsible".
     ''' </summary>
-    Private Sub тхтПредставитель_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПредставитель.LostFocus
+    Private Sub тхтСтрахПредставитель_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПредставитель.LostFocus
         setting.ChangeAppSetting("defResponsible", тхтСтрахПредставитель.Text.ToString)
     End Sub
 #End Region
@@ -586,7 +585,7 @@ Partial Public Class ОсновнаяФорма
             Запись.Ключ = "<страх_представитель>" : Запись.Значение = тхтСтрахПредставитель.Text : Список.Add(Запись)
         End If
         Запись = New КлючЗначение()
-        Запись.Ключ = "<страх_проц>" : Запись.Значение = тхтСтрахПроцент2.Text : Список.Add(Запись)
+        Запись.Ключ = "<страх_проц>" : Запись.Значение = тхтСтрахПроцент.Text : Список.Add(Запись)
         Запись = New КлючЗначение()
         Запись.Ключ = "<страх_премия>" : Запись.Значение = тхтСтрахСумма.Text : Список.Add(Запись)
         Запись = New КлючЗначение()

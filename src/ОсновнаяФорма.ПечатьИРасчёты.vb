@@ -42,7 +42,7 @@ Partial Public Class ОсновнаяФорма
             ' Indexing [0] cannot fail, because the check above rejected blank names. The result
             ' has the form "Пакет № 12 (dd.MM.yyyy Фамилия И.О.)".
             str2 = str2(0)
-            НазваниеПакета = "Пакет № " + тхтНомерПакета.Text + " (" + Format(Convert.ToDateTime(дтпДатаПокета.Text), "dd.MM.yyyy") + " " + _
+            НазваниеПакета = "Пакет № " + тхтНомерПакета.Text + " (" + Format(Convert.ToDateTime(дтпДатаПакета.Text), "dd.MM.yyyy") + " " + _
                 str1 + " " + str.ToUpper + "." + str2.ToUpper + ".)"
 
             'проверка наличия папки для сохранения/создания документов
@@ -200,7 +200,7 @@ Partial Public Class ОсновнаяФорма
                             frmOutput.Событие.Text = "Обработка переменных"
                             СтрокаСостояния.Items(0).Text = "Обработка переменных"
                             Application.DoEvents()
-                            SearchAndReplace2(WordApp, kz.Ключ.ToString, kz.Значение.ToString)
+                            SearchAndReplace(WordApp, kz.Ключ.ToString, kz.Значение.ToString)
                     End Select
                 Next
                 WordApp.Documents.Close()
@@ -247,7 +247,7 @@ Partial Public Class ОсновнаяФорма
     ''' Errors are swallowed, so a key that fails is left in the text and the other keys are still
     ''' processed.
     ''' </summary>
-    Private Sub SearchAndReplace2(ByVal xWord As Word.Application, _
+    Private Sub SearchAndReplace(ByVal xWord As Word.Application, _
                                  ByVal xKey As String, ByVal yKey As String)
         Dim str As String
 
@@ -294,7 +294,7 @@ Partial Public Class ОсновнаяФорма
     ''' <summary>
     ''' Finds xKey in the active document and puts a table on the found range: a header row from
     ''' the columns' HeaderText, then one row for each grid row (the new-row placeholder left out).
-    ''' A document without xKey stays as it is; errors are swallowed as in SearchAndReplace2.
+    ''' A document without xKey stays as it is; errors are swallowed as in SearchAndReplace.
     ''' </summary>
     Private Sub ТаблицаИзСетки(ByVal xWord As Word.Application, ByVal xKey As String, _
                                ByVal tabl As DataGridView, ByVal ParamArray Колонки() As Integer)
@@ -318,7 +318,7 @@ Partial Public Class ОсновнаяФорма
         End Try
     End Sub
     Private Sub ВыходToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ВыходToolStripMenuItem.Click
-        Me.дтпДатаПокета.Focus()
+        Me.дтпДатаПакета.Focus()
         setting = Nothing
         Application.Exit()
     End Sub
@@ -470,13 +470,13 @@ Partial Public Class ОсновнаяФорма
             temp = Convert.ToDouble(тхтСумма.Text)
 
             If тхтМинПлат.Text = "" Then тхтМинПлат.Text = 0
-            If тхтСтрахПроцент2.Text = "" Then тхтСтрахПроцент2.Text = 0
+            If тхтСтрахПроцент.Text = "" Then тхтСтрахПроцент.Text = 0
 
             Dim Остаток As Double = фОстаток()
             ' No schedule is built when nothing remains after the minimum payment.
             If Остаток <= 0 Then Exit Sub
 
-            Dim комиссия As Double = Convert.ToDouble(тхтСтрахПроцент2.Text)
+            Dim комиссия As Double = Convert.ToDouble(тхтСтрахПроцент.Text)
             тхтСтрахСумма.Text = Format((temp / 100) * комиссия, "N")
 
             ОплаченоПроцент.Text = "(" & Format(Convert.ToDouble(тхтМинПлат.Text) / (temp / 100), "N") & " %)"
@@ -561,11 +561,11 @@ Partial Public Class ОсновнаяФорма
         'Тщательный контроль ввода
         If тхтСумма.Text = "" Then тхтСумма.Text = 0
         If тхтМинПлат.Text = "" Then тхтМинПлат.Text = 0
-        If тхтСтрахПроцент2.Text = "" Then тхтСтрахПроцент2.Text = 0
+        If тхтСтрахПроцент.Text = "" Then тхтСтрахПроцент.Text = 0
 
         Dim Остаток As Double = фОстаток()
         If Остаток <= 0 Then Exit Sub
-        Dim процент As Double = Convert.ToDouble(тхтСтрахПроцент2.Text)
+        Dim процент As Double = Convert.ToDouble(тхтСтрахПроцент.Text)
         тхтСтрахСумма.Text = Format(Остаток / 100 * процент, "N")
 
 
@@ -646,11 +646,11 @@ Partial Public Class ОсновнаяФорма
     ''' </summary>
     Private Sub тхтНомерПакета_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles тхтНомерПакета.KeyDown
         If e.KeyCode = Keys.Enter Then
-            дтпДатаПокета.Select()
+            дтпДатаПакета.Select()
         End If
     End Sub
 
-    Private Sub дтпДатаПокета_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles дтпДатаПокета.KeyDown
+    Private Sub дтпДатаПакета_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles дтпДатаПакета.KeyDown
         If e.KeyCode = Keys.Enter Then
             тхтПроценты.Select()
         End If

@@ -7,7 +7,7 @@ Partial Public Class ОсновнаяФорма
 		СтрокаСостояния.Items.Item(1).Text = Now
 	End Sub
 	' ==============================================================================================
-	Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub ОсновнаяФорма_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		СтрокаСостояния.Items.Item(0).Text = "Программа готова к работе!"
 	End Sub
 	' ==============================================================================================

@@ -6,7 +6,7 @@ Partial Class ОсновнаяФорма
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents ВерхняяПанель As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents дтпДатаПокета As System.Windows.Forms.DateTimePicker
+    Friend WithEvents дтпДатаПакета As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents кбРассрочка As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label

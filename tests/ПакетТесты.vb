@@ -53,10 +53,10 @@ Public Class ПакетТесты
                       окно.кмдНазад.PerformClick()
                       Assert.Equal(0, окно.ткЗакладки.SelectedIndex)
                       Нажать(окно.тхтНомерПакета, Keys.Enter)
-                      Assert.True(окно.дтпДатаПокета.Focused)
+                      Assert.True(окно.дтпДатаПакета.Focused)
                       Нажать(окно.тхтПродВеб, Keys.Enter)
                       Assert.True(окно.тхтОтвЛицо.Focused)
-                      Нажать(окно.тхтСтрахПроцент2, Keys.Enter)
+                      Нажать(окно.тхтСтрахПроцент, Keys.Enter)
                       Assert.True(окно.тхтПокФам.Focused)
                       Нажать(окно.тхтПокСотТел, Keys.Enter)
                       Assert.True(окно.кмдДалее.Focused)
@@ -78,7 +78,7 @@ Public Class ПакетТесты
                       Assert.False(окно.дтпДатаЗаявления.Enabled)
                       окно.чкДогЗалог.Checked = True
                       Assert.True(окно.тхтНомерЗалог.Enabled AndAlso окно.дтпДатаЗалог.Enabled)
-                      окно.дтпДатаПокета.Value = #3/10/2027#
+                      окно.дтпДатаПакета.Value = #3/10/2027#
                       For Each дата In {окно.дтпДатаЗаявления, окно.дтпДатаДогКупли, окно.дтпДатаЗалог, окно.дтпДатаПолис, окно.дтпДатаОпись}
                           Assert.Equal(#3/10/2027#, дата.Value.Date)
                       Next
