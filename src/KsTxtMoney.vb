@@ -2,8 +2,7 @@ Public Class KsTxtMoney
 
     Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)
         MyBase.OnKeyPress(e)
-        Dim eh As Integer = AscW(e.KeyChar)
-        If eh = 13 Then
+        If e.KeyChar = ControlChars.Cr Then
             ConvertToMoney()
         End If
     End Sub

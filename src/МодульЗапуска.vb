@@ -13,7 +13,6 @@ Module МодульЗапуска
     Private XpStyle As Boolean = True 'временная
     Private авд As String = "0"
     Sub main()
-        Dim событие_ As Boolean = True
         If File.Exists(FileSetting) Then
             Try
                 setting = New ConfigFileHelper(FileSetting)

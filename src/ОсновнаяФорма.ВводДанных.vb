@@ -221,7 +221,7 @@ Partial Public Class ОсновнаяФорма
     Private Sub тхтСтрахПроцент_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПроцент.LostFocus
         ' Saves the insurance percent as a default every time the field loses focus, whether or
         ' not it changed.
-        setting.ChangeAppSetting("defStraxProc", тхтСтрахПроцент.Text.ToString)
+        setting.ChangeAppSetting("defStraxProc", тхтСтрахПроцент.Text)
     End Sub
     ''' <summary>
     ''' Runs on every keystroke, so Платежи2 recalculates while the percent is still being typed.
@@ -429,71 +429,71 @@ Partial Public Class ОсновнаяФорма
 
         ' Persists the interest rate under "defProcent" for the next session. Renaming any of
         ' these keys orphans values already saved under the old name.
-        setting.ChangeAppSetting("defProcent", тхтПроценты.Text.ToString)
+        setting.ChangeAppSetting("defProcent", тхтПроценты.Text)
 
     End Sub
     ' Изменение рассрочки
     Private Sub кбРассрочка_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles кбРассрочка.LostFocus
 
         ' Stores the combo box text, not the selected index, as the default instalment term.
-        setting.ChangeAppSetting("defRassrochka", кбРассрочка.Text.ToString)
+        setting.ChangeAppSetting("defRassrochka", кбРассрочка.Text)
 
     End Sub
     Private Sub тхтПроцентМинПлатеж_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПроцентМинПлатеж.LostFocus
         ' Saves the minimum-payment percent under "defMinProc" on leaving the field.
-        setting.ChangeAppSetting("defMinProc", тхтПроцентМинПлатеж.Text.ToString)
+        setting.ChangeAppSetting("defMinProc", тхтПроцентМинПлатеж.Text)
     End Sub
 #Region "Продавец"
     Private Sub тхтПродавец_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродавец.LostFocus
 
         ' The seller fields below each persist on focus loss under their own key, so a value is
         ' kept even if the form closes before saving the package.
-        setting.ChangeAppSetting("defName", тхтПродавец.Text.ToString)
+        setting.ChangeAppSetting("defName", тхтПродавец.Text)
 
     End Sub
     Private Sub тхтПродФИО_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродФИО.LostFocus
 
-        setting.ChangeAppSetting("defFio", тхтПродФИО.Text.ToString)
+        setting.ChangeAppSetting("defFio", тхтПродФИО.Text)
 
     End Sub
     Private Sub тхтПродАдрес_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродАдрес.LostFocus
 
-        setting.ChangeAppSetting("defAddress", тхтПродАдрес.Text.ToString)
+        setting.ChangeAppSetting("defAddress", тхтПродАдрес.Text)
 
     End Sub
     Private Sub тхтПродДеятельность_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродДеятельность.LostFocus
 
-        setting.ChangeAppSetting("defActivity", тхтПродДеятельность.Text.ToString)
+        setting.ChangeAppSetting("defActivity", тхтПродДеятельность.Text)
 
     End Sub
     Private Sub тхтПродДомТел_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродДомТел.LostFocus
 
-        setting.ChangeAppSetting("defPhoneDom", тхтПродДомТел.Text.ToString)
+        setting.ChangeAppSetting("defPhoneDom", тхтПродДомТел.Text)
 
     End Sub
     Private Sub тхтПродСотТел_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродСотТел.LostFocus
 
-        setting.ChangeAppSetting("defPhoneSot", тхтПродСотТел.Text.ToString)
+        setting.ChangeAppSetting("defPhoneSot", тхтПродСотТел.Text)
 
     End Sub
     Private Sub тхтПродФакс_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродФакс.LostFocus
 
-        setting.ChangeAppSetting("defFax", тхтПродФакс.Text.ToString)
+        setting.ChangeAppSetting("defFax", тхтПродФакс.Text)
 
     End Sub
     Private Sub тхтПродПочта_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродПочта.LostFocus
 
-        setting.ChangeAppSetting("defMail", тхтПродПочта.Text.ToString)
+        setting.ChangeAppSetting("defMail", тхтПродПочта.Text)
 
     End Sub
     Private Sub тхтПродВеб_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтПродВеб.LostFocus
-        setting.ChangeAppSetting("defWww", тхтПродВеб.Text.ToString)
+        setting.ChangeAppSetting("defWww", тхтПродВеб.Text)
     End Sub
     ''' <summary>
     ''' The responsible person is stored with the seller defaults under "defOtvet".
     ''' </summary>
     Private Sub тхтОтвЛицо_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтОтвЛицо.LostFocus
-        setting.ChangeAppSetting("defOtvet", тхтОтвЛицо.Text.ToString)
+        setting.ChangeAppSetting("defOtvet", тхтОтвЛицо.Text)
     End Sub
 #End Region
 #Region "Страхователь"
@@ -501,7 +501,7 @@ Partial Public Class ОсновнаяФорма
     ''' The representative is stored under "defResponsible".
     ''' </summary>
     Private Sub тхтСтрахПредставитель_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles тхтСтрахПредставитель.LostFocus
-        setting.ChangeAppSetting("defResponsible", тхтСтрахПредставитель.Text.ToString)
+        setting.ChangeAppSetting("defResponsible", тхтСтрахПредставитель.Text)
     End Sub
 #End Region
 #End Region

@@ -15,7 +15,6 @@ Partial Public Class ОсновнаяФорма
         ЗаполнитьСписок()
         Dim WordApp As Word.Application
         Dim xIndex, numIndex As Integer
-        Dim oProc As Process
         Dim xPath As String = DocumentDirPath
         Dim xFiles() As String
         Dim str, str1 As String
@@ -67,7 +66,7 @@ Partial Public Class ОсновнаяФорма
             ' file is still open, the Delete throws and the Catch below ends the command.
             Do
                 If Not IO.Directory.Exists(xPath) Then Exit Do
-                MsgBox("Для продолжения закройте все открытые ранее папки, файлы для этого пакета и нажмите ОК! " & Chr(13) & Chr(10) & _
+                MsgBox("Для продолжения закройте все открытые ранее папки, файлы для этого пакета и нажмите ОК! " & vbCrLf & _
                 "В противном случае возникнет ошибка дуступа к файлу!", MsgBoxStyle.Information, "Сохранение созданных документов")
                 IO.Directory.Delete(xPath, True)
             Loop
@@ -88,8 +87,6 @@ Partial Public Class ОсновнаяФорма
             ' With a three-letter extension, the "*.doc" pattern also matches ".docx" files.
             xFiles = IO.Directory.GetFiles(Application.StartupPath + "\шаблоны", "*.doc")
 
-            numIndex = 0
-            str = ""
             For xIndex = 0 To xFiles.Length - 1
                 str = IO.Path.GetFileName(xFiles(xIndex))
                 str1 = xPath + "\" + str
@@ -152,7 +149,6 @@ Partial Public Class ОсновнаяФорма
         xFiles = IO.Directory.GetFiles(xPath, "*.doc")
         ' One hidden Word instance serves every file and is quit after the loop.
         WordApp = New Word.Application()
-        xIndex = 0
 
         WordApp.Visible = False
         Application.DoEvents()
@@ -164,14 +160,12 @@ Partial Public Class ОсновнаяФорма
                 ' The opened file becomes the active document, which is the one the Selection-based
                 ' replace and the table builders edit.
                 WordApp.Documents.Open(xFiles(xIndex))   'открываем файл
-                numIndex = 0
                 Application.DoEvents()
                 ' Every key in Список is applied to every document. The table keys build tables
                 ' instead of doing a text replace.
                 For numIndex = 0 To Список.Count - 1
-                    Dim kz As КлючЗначение = New КлючЗначение()
-                    kz = CType(Список(numIndex), КлючЗначение)
-                    Select Case kz.Ключ.ToString
+                    Dim kz As КлючЗначение = CType(Список(numIndex), КлючЗначение)
+                    Select Case kz.Ключ
                         Case "<табл_пок>"
                             Application.DoEvents()
                             frmOutput.Событие.Text = "Заполнение таблицы: товар"
@@ -200,7 +194,7 @@ Partial Public Class ОсновнаяФорма
                             frmOutput.Событие.Text = "Обработка переменных"
                             СтрокаСостояния.Items(0).Text = "Обработка переменных"
                             Application.DoEvents()
-                            SearchAndReplace(WordApp, kz.Ключ.ToString, kz.Значение.ToString)
+                            SearchAndReplace(WordApp, kz.Ключ, kz.Значение.ToString)
                     End Select
                 Next
                 WordApp.Documents.Close()
@@ -212,20 +206,16 @@ Partial Public Class ОсновнаяФорма
         Application.DoEvents()
         frmOutput.Событие.Text = "Открытие папки с документами"
         СтрокаСостояния.Items(0).Text = ""
-        oProc = New Process()
         Application.DoEvents()
         СтрокаСостояния.Items(0).Text = "Открытие папки с документами"
         Try
             ' The path is quoted because the package name always contains spaces, and Explorer
             ' must receive it as one argument.
             Process.Start("Explorer.exe", """" & xPath & """")
-            oProc.Close()
         Catch ex As Exception
             frmOutput.Close()
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
-        oProc.Dispose()
-        numIndex = 0
         Try
             ' The package number is saved as docNum only when it parses as an integer; otherwise
             ' the setting stays as it was.
@@ -444,7 +434,6 @@ Partial Public Class ОсновнаяФорма
     Private Function SumCells(ByVal tabl As DataGridView) As Double
         Dim row As DataGridViewRow
         Dim sum As Double
-        sum = Nothing
         For Each row In tabl.Rows
             Try
                 sum += Convert.ToDouble(row.Cells(6).Value)
@@ -466,8 +455,8 @@ Partial Public Class ОсновнаяФорма
         Try
             'Тщательный контроль ввода
             If тхтСумма.Text = "" Then тхтСумма.Text = 0
-            Dim temp As Double
-            temp = Convert.ToDouble(тхтСумма.Text)
+            Dim Сумма As Double
+            Сумма = Convert.ToDouble(тхтСумма.Text)
 
             If тхтМинПлат.Text = "" Then тхтМинПлат.Text = 0
             If тхтСтрахПроцент.Text = "" Then тхтСтрахПроцент.Text = 0
@@ -477,18 +466,18 @@ Partial Public Class ОсновнаяФорма
             If Остаток <= 0 Then Exit Sub
 
             Dim комиссия As Double = Convert.ToDouble(тхтСтрахПроцент.Text)
-            тхтСтрахСумма.Text = Format((temp / 100) * комиссия, "N")
+            тхтСтрахСумма.Text = Format((Сумма / 100) * комиссия, "N")
 
-            ОплаченоПроцент.Text = "(" & Format(Convert.ToDouble(тхтМинПлат.Text) / (temp / 100), "N") & " %)"
+            ОплаченоПроцент.Text = "(" & Format(Convert.ToDouble(тхтМинПлат.Text) / (Сумма / 100), "N") & " %)"
 
             'процент за кредит
             Dim pc As Integer = Convert.ToInt32(тхтПроценты.Text)
             ' Annual percent spread evenly over months and charged on the whole remainder.
             ' Example: 24 % over 6 months gives пл = 12, so a remainder of 10000 becomes 11200.
-            Dim year As Double = pc / 12
+            Dim pcMonth As Double = pc / 12
             'срок кредитования
             Dim months As Integer = фСрок(), пл As Double
-            пл = year * months
+            пл = pcMonth * months
 
             Dim общСумм As Double = Остаток + ((Остаток / 100) * пл)
             'округляем сумму платежа
@@ -627,7 +616,6 @@ Partial Public Class ОсновнаяФорма
     ''' are skipped.
     ''' </summary>
     Private Function КоличествоПокупок() As Integer
-        Dim rowCount As Integer = 2
         Dim rowD As DataGridViewRow
         Dim ovCnt As Integer = 0
         For Each rowD In dgwBasket.Rows
@@ -635,7 +623,6 @@ Partial Public Class ОсновнаяФорма
                 ovCnt += Convert.ToInt32(rowD.Cells(5).Value)
             Catch ex As Exception
             End Try
-            rowCount += 1
         Next
         Return ovCnt
     End Function

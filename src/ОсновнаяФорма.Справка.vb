@@ -72,8 +72,7 @@ Partial Public Class ОсновнаяФорма
 
     Private Function СписокШаблонов() As String()
         ' The "*.doc" pattern also matches .docx files; a missing folder throws.
-        Dim Rus() As String = Directory.GetFiles(Application.StartupPath & "\шаблоны", "*.doc")
-        Return Rus
+        Return Directory.GetFiles(Application.StartupPath & "\шаблоны", "*.doc")
     End Function
 
     Private Sub СтраховаяСумма()
@@ -86,13 +85,13 @@ Partial Public Class ОсновнаяФорма
     ''' </summary>
     Private Function фОстаток() As Double
         Try
-            Dim Сумма, Плтеж As Double
+            Dim Сумма, Платеж As Double
             Сумма = Convert.ToDouble(Me.тхтСумма.Text)
-            Плтеж = Convert.ToDouble(Me.тхтМинПлат.Text)
-            If Сумма = 0 Or Плтеж = 0 Then
+            Платеж = Convert.ToDouble(Me.тхтМинПлат.Text)
+            If Сумма = 0 Or Платеж = 0 Then
                 Exit Function
             End If
-            Return Сумма - Плтеж
+            Return Сумма - Платеж
         Catch ex As Exception
             Return 0
         End Try
@@ -103,9 +102,7 @@ Partial Public Class ОсновнаяФорма
     ''' </summary>
     Private Function фСрок() As Integer
         Dim Срок As Integer = 0
-        Dim Текст As String = ""
-        Текст = Me.кбРассрочка.Text
-        Select Case Текст
+        Select Case Me.кбРассрочка.Text
             Case "3 месяца"
                 Срок = 3
             Case "6 месяцев"
@@ -119,8 +116,6 @@ Partial Public Class ОсновнаяФорма
     End Function
 
     Private Sub ПомощьToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПомощьToolStripMenuItem.Click
-        Dim myProc As New Process
-
         Try
             ' A relative path, resolved against the current working directory.
             Process.Start("help.chm")
@@ -130,8 +125,6 @@ Partial Public Class ОсновнаяФорма
     End Sub
 
     Private Sub СайтПрограммыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СайтПрограммыToolStripMenuItem.Click
-
-        Dim myProc As New Process
         Try
             Process.Start("http://www.docs-editor.example/")
         Catch myException As Exception
